@@ -1,0 +1,109 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class Vypnu
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Vypnu))
+        Me.LabelZpravaVypnu = New System.Windows.Forms.Label()
+        Me.ButtonOdlozit10m = New System.Windows.Forms.Button()
+        Me.ButtonOdlozit30m = New System.Windows.Forms.Button()
+        Me.ButtonOdlozit60m = New System.Windows.Forms.Button()
+        Me.ButtonOK = New System.Windows.Forms.Button()
+        Me.SuspendLayout()
+        '
+        'LabelZpravaVypnu
+        '
+        Me.LabelZpravaVypnu.AutoSize = True
+        Me.LabelZpravaVypnu.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.LabelZpravaVypnu.Location = New System.Drawing.Point(72, 38)
+        Me.LabelZpravaVypnu.Name = "LabelZpravaVypnu"
+        Me.LabelZpravaVypnu.Size = New System.Drawing.Size(180, 24)
+        Me.LabelZpravaVypnu.TabIndex = 0
+        Me.LabelZpravaVypnu.Text = "Vypnu PC za: 0 min."
+        '
+        'ButtonOdlozit10m
+        '
+        Me.ButtonOdlozit10m.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.ButtonOdlozit10m.Location = New System.Drawing.Point(12, 118)
+        Me.ButtonOdlozit10m.Name = "ButtonOdlozit10m"
+        Me.ButtonOdlozit10m.Size = New System.Drawing.Size(78, 41)
+        Me.ButtonOdlozit10m.TabIndex = 1
+        Me.ButtonOdlozit10m.Text = "Odložit o 10min."
+        Me.ButtonOdlozit10m.UseVisualStyleBackColor = True
+        '
+        'ButtonOdlozit30m
+        '
+        Me.ButtonOdlozit30m.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.ButtonOdlozit30m.Location = New System.Drawing.Point(96, 118)
+        Me.ButtonOdlozit30m.Name = "ButtonOdlozit30m"
+        Me.ButtonOdlozit30m.Size = New System.Drawing.Size(78, 41)
+        Me.ButtonOdlozit30m.TabIndex = 2
+        Me.ButtonOdlozit30m.Text = "Odložit o 30min."
+        Me.ButtonOdlozit30m.UseVisualStyleBackColor = True
+        '
+        'ButtonOdlozit60m
+        '
+        Me.ButtonOdlozit60m.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.ButtonOdlozit60m.Location = New System.Drawing.Point(180, 118)
+        Me.ButtonOdlozit60m.Name = "ButtonOdlozit60m"
+        Me.ButtonOdlozit60m.Size = New System.Drawing.Size(78, 41)
+        Me.ButtonOdlozit60m.TabIndex = 3
+        Me.ButtonOdlozit60m.Text = "Odložit o 60min."
+        Me.ButtonOdlozit60m.UseVisualStyleBackColor = True
+        '
+        'ButtonOK
+        '
+        Me.ButtonOK.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.ButtonOK.Location = New System.Drawing.Point(282, 118)
+        Me.ButtonOK.Name = "ButtonOK"
+        Me.ButtonOK.Size = New System.Drawing.Size(45, 41)
+        Me.ButtonOK.TabIndex = 4
+        Me.ButtonOK.Text = "OK"
+        Me.ButtonOK.UseVisualStyleBackColor = True
+        '
+        'Vypnu
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(339, 171)
+        Me.Controls.Add(Me.ButtonOK)
+        Me.Controls.Add(Me.ButtonOdlozit60m)
+        Me.Controls.Add(Me.ButtonOdlozit30m)
+        Me.Controls.Add(Me.ButtonOdlozit10m)
+        Me.Controls.Add(Me.LabelZpravaVypnu)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "Vypnu"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Vypnu PC"
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents LabelZpravaVypnu As System.Windows.Forms.Label
+    Friend WithEvents ButtonOdlozit10m As System.Windows.Forms.Button
+    Friend WithEvents ButtonOdlozit30m As System.Windows.Forms.Button
+    Friend WithEvents ButtonOdlozit60m As System.Windows.Forms.Button
+    Friend WithEvents ButtonOK As System.Windows.Forms.Button
+End Class

@@ -1,0 +1,59 @@
+Partial Class nastaveni
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents RadioButtonKancelarsky As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButtonHerni As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButtonNotebook As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButtonKc As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButtonEuro As System.Windows.Forms.RadioButton
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents TextBoxKoruny As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxEuro As System.Windows.Forms.TextBox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents GroupBoxTypPC As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBoxMena As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBoxVypinac As System.Windows.Forms.GroupBox
+    Friend WithEvents RadioButtonCasSitovy As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButtonCasPevny As System.Windows.Forms.RadioButton
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents TextBoxVlastniSpotrebaCislo As System.Windows.Forms.TextBox
+    Friend WithEvents RadioButtonVlastniSpotreba As System.Windows.Forms.RadioButton
+    Friend WithEvents ButtonUlozit As System.Windows.Forms.Button
+    Friend WithEvents LabelUlozitOtaznik As System.Windows.Forms.Label
+    Friend WithEvents ComboBoxHodina As System.Windows.Forms.ComboBox
+    Friend WithEvents LabelDvojtecka As System.Windows.Forms.Label
+    Friend WithEvents ComboBoxMinuta As System.Windows.Forms.ComboBox
+    Friend WithEvents TextBoxSlozkaCesta As System.Windows.Forms.TextBox
+    Friend WithEvents ButtonSlozka As System.Windows.Forms.Button
+    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents ButtonZavrit As System.Windows.Forms.Button
+    Friend WithEvents ButtonDalsiNastaveni As System.Windows.Forms.Button
+    Friend WithEvents TimerPosuvSirkyOknaVelke As System.Windows.Forms.Timer
+    Friend WithEvents TimerPosuvSirkyOknaMale As System.Windows.Forms.Timer
+    Friend WithEvents GroupBoxNastaveniDalsi As System.Windows.Forms.GroupBox
+    Friend WithEvents CheckBoxVypinatPocitac As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxVyuzitiCPU As System.Windows.Forms.CheckBox
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents ComboBoxVytizenostProcenta As System.Windows.Forms.ComboBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents ComboBoxVytizenostSekundy As System.Windows.Forms.ComboBox
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents ComboBoxVarovaniPredemMinuty As System.Windows.Forms.ComboBox
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents ButtonIgnorovatVypnutiDnes As System.Windows.Forms.Button
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents LabelVypneDnesAnoNe As System.Windows.Forms.Label
+    Friend WithEvents LabelSekundyPoPracDobe As System.Windows.Forms.Label
+    Friend WithEvents GroupBoxDnyVtydnu As System.Windows.Forms.GroupBox
+    Friend WithEvents CheckBoxNe As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxSo As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxPa As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxCt As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxSt As System.Windows.Forms.CheckBox
+
+End Class
