@@ -13,6 +13,7 @@ Public Class VyuzitiCPU
     Private Sub VyuzitiCPU_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
         ' Closing the hidden dialogs leaves this window as the only visible countdown.
         Form1.Vypinam = 0
+        Form1.TimerMerimVyuzitiCPU.Enabled = True
 
         'skryté diagy
         Vypnu.Close()

@@ -66,7 +66,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub Form1_Resize(sender As Object, e As EventArgs)
+    Private Sub Form1_Resize(sender As Object, e As EventArgs) Handles Me.Resize
         If WindowState = FormWindowState.Minimized Then
             prehledy.Hide()
             prehledy.Close()
@@ -76,7 +76,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub Form1_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub Form1_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         Select Case e.KeyCode
             Case Keys.Escape
                 Me.WindowState = FormWindowState.Minimized
@@ -92,6 +92,9 @@ Public Class Form1
         ZapisStartDoRegistru()
         spustitAVPbg()
         NactiNastaveni()
+        ' This session's row is keyed by the start's date and time.
+        CasSpusteniProgramu = Format(Now, "dd.MM.yyyy HH:mm:ss")
+        zapisCasPrvni()
         ' The stored day total is shown at once instead of after the first timer tick.
         NactemeCelkovyTickZcelehoDne()
         PrevodTickNaCasCelkovy()
@@ -232,8 +235,8 @@ Public Class Form1
 
 #Region "Timer pro zapisování času"
     ''' <summary>
-    ''' Fires every 20 000 ms. It adds one to the session counter and refreshes the labels from the
-    ''' stored day total. Nothing is written to the database here.
+    ''' Fires every 20 000 ms. It adds one to the session counter, writes the session row, the
+    ''' minute stamp and the day total, and refreshes the labels from the stored day total.
     ''' </summary>
     Private Sub TimerTick_Tick(sender As Object, e As EventArgs) Handles TimerTick.Tick
         '----------timer pro zaznamenávání času počitače----------
@@ -242,6 +245,9 @@ Public Class Form1
         ' This keeps hodinyZticku and minutyZticku current for ZapisTick, while the labels use the
         ' day total instead.
         PrevodTickNaCas()
+        ZapisTick()
+        PisuDatumTickuDoVedlejsiDatabaze()
+        ZapisPredCasemCelyDen()
         NactemeCelkovyTickZcelehoDne()
         PrevodTickNaCasCelkovy()
         LabelProvozCas.Text = hodinyZtickuCelkovy & " hod. " & minutyZtickuCelkovy & " min."
