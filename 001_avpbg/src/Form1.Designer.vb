@@ -48,7 +48,6 @@ Partial Class Form1
         Me.ShowIcon = False
         Me.ShowInTaskbar = False
         Me.Text = "avp-bg"
-        Me.WindowState = System.Windows.Forms.FormWindowState.Minimized
         Me.ResumeLayout(False)
 
     End Sub

@@ -45,10 +45,6 @@ Public Class Form1
     ''' showing it, just to measure the CPU load for its settings window.
     ''' </summary>
     Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Me.Left = -50
-        Me.Top = -50
-        Me.Hide()
-
         NactiNastaveni()
         zbyvaloMinule = MinutDoVypnuti()
         If zbyvaloMinule <= 0 Then
@@ -58,6 +54,13 @@ Public Class Form1
             VypnuOdpocet.Show()
         End If
         TimerMinuta.Enabled = True
+    End Sub
+
+    ''' <summary>
+    ''' The application shows its main form after Load; this one hides again at once.
+    ''' </summary>
+    Private Sub Form1_Shown(sender As Object, e As EventArgs) Handles Me.Shown
+        Hide()
     End Sub
 
     Private Sub TimerMinuta_Tick(sender As Object, e As EventArgs) Handles TimerMinuta.Tick
