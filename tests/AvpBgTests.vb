@@ -40,6 +40,12 @@ Public Class AvpBgTests
             Pozadi.NactiNastaveni()
             Assert.Equal(pripad(0), Pozadi.MinutDoVypnuti())
         Next
+        ' With line 6 "cassitovy" the schedule is the network copy's.
+        NastaveniCasZa(40)
+        File.Copy(Slozka & "/setAVP-PC.nvi", Slozka & "/setAVP-PCSitove.nvi", True)
+        NastaveniCasZa(30, 6, "cassitovy")
+        Pozadi.NactiNastaveni()
+        Assert.Equal(40, Pozadi.MinutDoVypnuti())
     End Sub
 
     <Fact>
@@ -66,6 +72,7 @@ Public Class AvpBgTests
         Assert.Equal("Vypnu PC za: 60 min.", avp_bg.My.MyProject.Forms.VypnuOdpocet.LabelZpravaVypnu.Text)
         Udalost(Pozadi, "TimerMinuta_Tick")
         Assert.Equal(59, Pozadi.VypinacProMinusPevnyNedel)
+        Assert.Equal("Vypnu PC za: 59 min.", avp_bg.My.MyProject.Forms.VypnuOdpocet.LabelZpravaVypnu.Text)
     End Sub
 
     <Fact>

@@ -124,17 +124,16 @@ Public Class Form1
     End Function
 
     ''' <summary>
-    ''' With line 14's minutes or fewer left, the warning dialog is shown once and kept at
-    ''' "Vypnu PC za: N min.". A postponement lets it come again before the new time.
+    ''' With line 14's minutes or fewer left, the warning dialog is shown once; while it is open it
+    ''' says "Vypnu PC za: N min.". A postponement lets it come again before the new time.
     ''' </summary>
     Private Sub Varovani(ByVal zbyva As Integer, ByVal okno As Form, ByVal zprava As Label)
         If zbyva > zbyvaloMinule Then Vypinam = 0
-        If zbyva > 0 And zbyva <= Val(PoleNastaveni(14)) Then
-            zprava.Text = "Vypnu PC za: " & zbyva & " min."
-            If Vypinam = 0 Then
-                Vypinam = 1
-                okno.Show()
-            End If
+        Dim varovat As Boolean = zbyva > 0 And zbyva <= Val(PoleNastaveni(14)) And Vypinam = 0
+        If varovat Or okno.Visible Then zprava.Text = "Vypnu PC za: " & zbyva & " min."
+        If varovat Then
+            Vypinam = 1
+            okno.Show()
         End If
     End Sub
 
