@@ -51,15 +51,15 @@ Public Class AvpBgTests
     <Fact>
     Public Sub VarovaniAOdlozeniPosunouCas()
         NastaveniCasZa(5)
-        Udalost(Pozadi, "Form1_Load")
-        Udalost(Pozadi, "TimerMinuta_Tick")
+        Vyvolej(Pozadi, "OnLoad")
+        Vyvolej(Pozadi.TimerMinuta, "OnTick")
         Dim okno As avp_bg.Vypnu = avp_bg.My.MyProject.Forms.Vypnu
         Assert.True(okno.Visible)
         Assert.Equal("Vypnu PC za: 5 min.", okno.LabelZpravaVypnu.Text)
         okno.ButtonOdlozit10m.PerformClick()
         Assert.Equal(15, Pozadi.MinutDoVypnuti())
         NastaveniCasZa(5, 14, "15")
-        Udalost(Pozadi, "TimerMinuta_Tick")
+        Vyvolej(Pozadi.TimerMinuta, "OnTick")
         Assert.True(avp_bg.My.MyProject.Forms.Vypnu.Visible)
         Assert.Equal("Vypnu PC za: 15 min.", avp_bg.My.MyProject.Forms.Vypnu.LabelZpravaVypnu.Text)
     End Sub
@@ -67,10 +67,10 @@ Public Class AvpBgTests
     <Fact>
     Public Sub PozdniStartOdpocitava60Minut()
         NastaveniCasZa(-5)
-        Udalost(Pozadi, "Form1_Load")
+        Vyvolej(Pozadi, "OnLoad")
         Assert.True(avp_bg.My.MyProject.Forms.VypnuOdpocet.Visible)
         Assert.Equal("Vypnu PC za: 60 min.", avp_bg.My.MyProject.Forms.VypnuOdpocet.LabelZpravaVypnu.Text)
-        Udalost(Pozadi, "TimerMinuta_Tick")
+        Vyvolej(Pozadi.TimerMinuta, "OnTick")
         Assert.Equal(59, Pozadi.VypinacProMinusPevnyNedel)
         Assert.Equal("Vypnu PC za: 59 min.", avp_bg.My.MyProject.Forms.VypnuOdpocet.LabelZpravaVypnu.Text)
     End Sub
@@ -82,9 +82,9 @@ Public Class AvpBgTests
         Dim kopie As String = Path.Combine(Path.GetTempPath(), "avp-kopie.mdb")
         File.Delete(kopie)
         NastaveniCasZa(1, 19, "anokopirovat", 20, kopie, 21, "AnoJednorazove")
-        Udalost(Pozadi, "Form1_Load")
+        Vyvolej(Pozadi, "OnLoad")
         NastaveniCasZa(0, 19, "anokopirovat", 20, kopie, 21, "AnoJednorazove")
-        Udalost(Pozadi, "TimerMinuta_Tick")
+        Vyvolej(Pozadi.TimerMinuta, "OnTick")
         Assert.Equal("shutdown.exe -s -t 0", ZaznamStandIn().Trim())
         Assert.True(File.Exists(kopie))
         Assert.Equal("nevyp", File.ReadAllLines(Slozka & "/setAVP-PC.nvi")(9))
@@ -97,16 +97,16 @@ Public Class AvpBgTests
         Pozadi.VeCasVypnuti()
         Dim okno As avp_bg.VyuzitiCPU = avp_bg.My.MyProject.Forms.VyuzitiCPU
         Assert.True(okno.Visible And okno.TimerMysSouradnice.Enabled And Pozadi.TimerMerimVyuzitiCPU.Enabled)
-        Udalost(Pozadi, "TimerMerimVyuzitiCPU_Tick")
+        Vyvolej(Pozadi.TimerMerimVyuzitiCPU, "OnTick")
         Assert.Equal("1s.", okno.LabelSekundy.Text)
         Pozadi.PoleNastaveni(12) = "0"
-        Udalost(Pozadi, "TimerMerimVyuzitiCPU_Tick")
+        Vyvolej(Pozadi.TimerMerimVyuzitiCPU, "OnTick")
         Assert.Equal("2s.", okno.LabelSekundy.Text)
         Assert.Equal("Čekám na menší vytížení jak 0% po dobu 2s.", okno.LabelCekam.Text)
         Pozadi.PoleNastaveni(12) = "101"
-        Udalost(Pozadi, "TimerMerimVyuzitiCPU_Tick")
+        Vyvolej(Pozadi.TimerMerimVyuzitiCPU, "OnTick")
         Assert.Equal("", ZaznamStandIn())
-        Udalost(Pozadi, "TimerMerimVyuzitiCPU_Tick")
+        Vyvolej(Pozadi.TimerMerimVyuzitiCPU, "OnTick")
         Assert.Equal("shutdown.exe -s -t 0", ZaznamStandIn().Trim())
     End Sub
 
@@ -117,7 +117,7 @@ Public Class AvpBgTests
         Pozadi.VeCasVypnuti()
         Dim okno As avp_bg.VyuzitiCPU = avp_bg.My.MyProject.Forms.VyuzitiCPU
         Pozadi.pohybMysiPrvniVstupX = Control.MousePosition.X + 100
-        Udalost(okno, "TimerMysSouradnice_Tick")
+        Vyvolej(okno.TimerMysSouradnice, "OnTick")
         Assert.True(okno.IsDisposed)
         Assert.False(okno.TimerMysSouradnice.Enabled Or Pozadi.TimerMerimVyuzitiCPU.Enabled)
         Assert.Equal(65, Pozadi.VypinacProMinusPevnyNedel)
@@ -129,13 +129,13 @@ Public Class AvpBgTests
         Nastaveni()
         Dim oknoNastaveni As SpotrebaPC_ProvozPC.nastaveni = SpotrebaPC_ProvozPC.My.MyProject.Forms.nastaveni
         oknoNastaveni.Show()
-        Udalost(oknoNastaveni, "ButtonZobrazVyuzitiCPU_Click")
+        Vyvolej(oknoNastaveni.ButtonZobrazVyuzitiCPU, "OnClick")
         Dim okno As avp_bg.VyuzitiCPU = avp_bg.My.MyProject.Forms.VyuzitiCPU
         Assert.True(okno.Visible And Pozadi.TimerMerimVyuzitiCPU.Enabled)
         Assert.False(okno.TimerMysSouradnice.Enabled)
         For i As Integer = 1 To 3
             Pockej(300)
-            Udalost(Pozadi, "TimerMerimVyuzitiCPU_Tick")
+            Vyvolej(Pozadi.TimerMerimVyuzitiCPU, "OnTick")
         Next
         Assert.Matches("^\d+%$", okno.LabelProcenta.Text)
         Assert.Equal("", ZaznamStandIn())

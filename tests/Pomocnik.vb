@@ -62,10 +62,11 @@ Module Pomocnik
     End Sub
 
     ''' <summary>
-    ''' Calls an event handler as its event would, e.g. Udalost(f, "TimerTick_Tick").
+    ''' Raises an event as its control does, through the control's protected On... method, so
+    ''' that the handlers wired to it run, e.g. Vyvolej(f.TimerTick, "OnTick").
     ''' </summary>
-    Public Sub Udalost(ByVal objekt As Object, ByVal handler As String, Optional ByVal e As EventArgs = Nothing)
-        objekt.GetType().GetMethod(handler, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(objekt, {objekt, If(e, EventArgs.Empty)})
+    Public Sub Vyvolej(ByVal objekt As Object, ByVal metoda As String, Optional ByVal e As EventArgs = Nothing)
+        objekt.GetType().GetMethod(metoda, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(objekt, {If(e, EventArgs.Empty)})
     End Sub
 
     ''' <summary>

@@ -24,19 +24,19 @@ Public Class SpotrebaPCTests
     <Fact>
     Public Sub ZaznamProvozuSezeniADenProJednuMinutu()
         Nastaveni(2, "120", 3, "Kc", 4, "5")
-        Udalost(Hlavni, "Form1_Load")
+        Vyvolej(Hlavni, "OnLoad")
         Dim sezeni As DataRow = Dotaz("data", "SELECT * FROM casy WHERE datum='" & Hlavni.CasSpusteniProgramu & "'").Rows(0)
         Assert.Equal(avp_bg.cas.CasTedMujDatum() & " " & avp_bg.cas.CasTedMujHM(), sezeni("casStart"))
         Assert.Equal(sezeni("casStart"), sezeni("casStop"))
         Assert.Equal(Environment.UserName, sezeni("uzivatel"))
 
-        Udalost(Hlavni, "TimerTick_Tick")
-        Udalost(Hlavni, "TimerTick_Tick")
+        Vyvolej(Hlavni.TimerTick, "OnTick")
+        Vyvolej(Hlavni.TimerTick, "OnTick")
         Dim den As String = "datum='" & avp_bg.cas.CasTedMujDatum() & " 23:59:59c'"
         Assert.Equal(0L, Dotaz("data", "SELECT tick FROM casy WHERE " & den).Rows(0)(0))
         ' The next clock minute: its stamp is not in casyticku yet.
         Dotaz("ticky", "DELETE FROM casyticku")
-        Udalost(Hlavni, "TimerTick_Tick")
+        Vyvolej(Hlavni.TimerTick, "OnTick")
 
         sezeni = Dotaz("data", "SELECT * FROM casy WHERE datum='" & Hlavni.CasSpusteniProgramu & "'").Rows(0)
         Assert.Equal({3L, "00:00", "0:03"}, {sezeni("tick"), sezeni("casRozdil"), sezeni("provozHod")})
@@ -143,7 +143,7 @@ Public Class SpotrebaPCTests
         Hlavni.Show()
         Dim okno As SpotrebaPC_ProvozPC.nastaveni = SpotrebaPC_ProvozPC.My.MyProject.Forms.nastaveni
         okno.Show()
-        Udalost(Hlavni, "Form1_KeyDown", New KeyEventArgs(Keys.Escape))
+        Vyvolej(Hlavni, "OnKeyDown", New KeyEventArgs(Keys.Escape))
         Pockej(1000)
         Assert.Equal(FormWindowState.Minimized, Hlavni.WindowState)
         Assert.True(okno.IsDisposed)
@@ -153,13 +153,13 @@ Public Class SpotrebaPCTests
     Public Sub KonecZavreOkno()
         Dim okno As SpotrebaPC_ProvozPC.Form1 = Hlavni()
         okno.Show()
-        Udalost(okno, "KonecToolStripMenuItem_Click")
+        okno.KonecToolStripMenuItem.PerformClick()
         Assert.True(okno.IsDisposed)
     End Sub
 
     <Fact>
     Public Sub PrehledyUkazujiZaznamenanyRadek()
-        Udalost(Hlavni, "Form1_Load")
+        Vyvolej(Hlavni, "OnLoad")
         Dim okno As SpotrebaPC_ProvozPC.prehledy = SpotrebaPC_ProvozPC.My.MyProject.Forms.prehledy
         okno.Show()
         Assert.Contains(okno.DataGridViewCasy.Rows.Cast(Of DataGridViewRow), Function(r) r.Cells("datum").Value = Hlavni.CasSpusteniProgramu)
