@@ -3,6 +3,7 @@
 ''' wait for a low CPU load.
 ''' </summary>
 Public Class AvpBgTests
+    Implements IDisposable
     Private ReadOnly posun As Integer
 
     Public Sub New()
@@ -10,6 +11,10 @@ Public Class AvpBgTests
         ' Near midnight the times are set two hours off and the postponement makes up for it.
         posun = If(Now.Hour >= 22, 120, If(Now.Hour < 2, -120, 0))
         Pozadi.CasPricitacPevnyNedel = posun
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Uklid()
     End Sub
 
     Private Function Pozadi() As avp_bg.Form1

@@ -30,6 +30,15 @@ Module Pomocnik
         If Now.Second > 50 Then Threading.Thread.Sleep((61 - Now.Second) * 1000)
     End Sub
 
+    ''' <summary>
+    ''' After each test: its forms closed and its program folder gone, so that no test's stand-in
+    ''' avp-bg.exe stays behind for the real program.
+    ''' </summary>
+    Public Sub Uklid()
+        NoveFormy()
+        If Directory.Exists(Slozka) Then Directory.Delete(Slozka, True)
+    End Sub
+
     Public Sub NoveFormy()
         SpotrebaPC_ProvozPC.My.MyProject.Forms.Form1 = Nothing
         SpotrebaPC_ProvozPC.My.MyProject.Forms.nastaveni = Nothing

@@ -2,8 +2,13 @@
 ''' SpotrebaPC-ProvozPC: start-up, recording, settings, overviews, registration, window.
 ''' </summary>
 Public Class SpotrebaPCTests
+    Implements IDisposable
     Public Sub New()
         Zacatek()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Uklid()
     End Sub
 
     Private Function Hlavni() As SpotrebaPC_ProvozPC.Form1
