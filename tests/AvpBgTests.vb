@@ -3,18 +3,13 @@
 ''' wait for a low CPU load.
 ''' </summary>
 Public Class AvpBgTests
-    Implements IDisposable
+    Inherits NovySpoustec
     Private ReadOnly posun As Integer
 
     Public Sub New()
-        Zacatek()
         ' Near midnight the times are set two hours off and the postponement makes up for it.
         posun = If(Now.Hour >= 22, 120, If(Now.Hour < 2, -120, 0))
         Pozadi.CasPricitacPevnyNedel = posun
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Uklid()
     End Sub
 
     Private Function Pozadi() As avp_bg.Form1

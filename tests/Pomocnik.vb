@@ -110,3 +110,18 @@ Module Pomocnik
         Return ""
     End Function
 End Module
+
+''' <summary>
+''' Each test starts from a fresh program folder (Zacatek) and removes it afterwards (Uklid).
+''' </summary>
+Public MustInherit Class NovySpoustec
+    Implements IDisposable
+
+    Protected Sub New()
+        Zacatek()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Uklid()
+    End Sub
+End Class

@@ -2,14 +2,7 @@
 ''' SpotrebaPC-ProvozPC: start-up, recording, settings, overviews, registration, window.
 ''' </summary>
 Public Class SpotrebaPCTests
-    Implements IDisposable
-    Public Sub New()
-        Zacatek()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Uklid()
-    End Sub
+    Inherits NovySpoustec
 
     Private Function Hlavni() As SpotrebaPC_ProvozPC.Form1
         Return SpotrebaPC_ProvozPC.My.MyProject.Forms.Form1
