@@ -138,6 +138,7 @@ Public Class AvpBgTests
             Vyvolej(Pozadi.TimerMerimVyuzitiCPU, "OnTick")
         Next
         Assert.Matches("^\d+%$", okno.LabelProcenta.Text)
+        Assert.NotEqual("00%", okno.LabelProcenta.Text)
         Assert.Equal("", ZaznamStandIn())
     End Sub
 End Class
