@@ -147,8 +147,8 @@ Public Class Form1
             pohybMysiPrvniVstupX = MousePosition.X
             pohybMysiPrvniVstupY = MousePosition.Y
             VyuzitiCPU.Show()
+            ' VyuzitiCPU_Load starts the measuring timer.
             VyuzitiCPU.TimerMysSouradnice.Enabled = True
-            TimerMerimVyuzitiCPU.Enabled = True
         Else
             VypnoutPC()
         End If
