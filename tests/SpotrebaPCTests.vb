@@ -37,7 +37,8 @@ Public Class SpotrebaPCTests
         Vyvolej(Hlavni.TimerTick, "OnTick")
 
         sezeni = Dotaz("data", "SELECT * FROM casy WHERE datum='" & Hlavni.CasSpusteniProgramu & "'").Rows(0)
-        Assert.Equal({3L, "00:00", "0:03"}, {sezeni("tick"), sezeni("casRozdil"), sezeni("provozHod")})
+        ' Two clock minutes: the session counts each once, not each 20-second tick.
+        Assert.Equal({2L, "00:00", "0:02"}, {sezeni("tick"), sezeni("casRozdil"), sezeni("provozHod")})
         Dim celkem As DataRow = Dotaz("data", "SELECT * FROM casy WHERE " & den).Rows(0)
         Assert.Equal({1L, "0:01", 0.002, 0.01}, {celkem("tick"), celkem("provozHod"), celkem("spotreba"), celkem("castka")})
         Assert.Equal("0 hod. 01 min.", Hlavni.LabelProvozCas.Text)
@@ -46,14 +47,17 @@ Public Class SpotrebaPCTests
 
     <Fact>
     Public Sub PrevodyTickuAVypocetSpotreby()
-        For Each pripad In {({135, 2, "15"}), ({120, 2, "00"}), ({65, 1, "05"})}
+        ' The last case in a culture with a decimal point.
+        For Each pripad In {({135, 2.0, "15", "cs-CZ"}), ({120, 2.0, "00", "cs-CZ"}), ({65, 1.0, "05", "cs-CZ"}), ({135, 2.0, "15", "en-US"})}
+            Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo(CStr(pripad(3)))
             Hlavni.tikani = pripad(0)
             Hlavni.PrevodTickNaCas()
-            Assert.Equal({pripad(1), pripad(2)}, {CInt(Hlavni.hodinyZticku), Hlavni.minutyZticku})
+            Assert.Equal({pripad(1), pripad(2)}, {Hlavni.hodinyZticku, Hlavni.minutyZticku})
             Hlavni.tickZCelehoDne = pripad(0)
             Hlavni.PrevodTickNaCasCelkovy()
-            Assert.Equal({pripad(1), pripad(2)}, {CInt(Hlavni.hodinyZtickuCelkovy), Hlavni.minutyZtickuCelkovy})
+            Assert.Equal({pripad(1), pripad(2)}, {Hlavni.hodinyZtickuCelkovy, Hlavni.minutyZtickuCelkovy})
         Next
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("cs-CZ")
 
         Hlavni.tickZCelehoDne = 90
         Hlavni.PoleNastaveni(2) = "120"

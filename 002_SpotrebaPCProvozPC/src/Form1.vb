@@ -235,18 +235,23 @@ Public Class Form1
 
 #Region "Timer pro zapisování času"
     ''' <summary>
-    ''' Fires every 20 000 ms. It adds one to the session counter, writes the session row, the
-    ''' minute stamp and the day total, and refreshes the labels from the stored day total.
+    ''' Fires every 20 000 ms, so that no clock minute is missed. It writes the minute stamp, adds
+    ''' one to the session counter on the first tick of a clock minute only, writes the session
+    ''' row and the day total, and refreshes the labels from the stored day total.
     ''' </summary>
     Private Sub TimerTick_Tick(sender As Object, e As EventArgs) Handles TimerTick.Tick
         '----------timer pro zaznamenávání času počitače----------
-        tikani = tikani + 1
+        ' PrevodTickNaCas reads ticks as minutes, so like the day total the session counter counts
+        ' a clock minute once, when its minute stamp is new.
+        PisuDatumTickuDoVedlejsiDatabaze()
+        If PovoleniZapsatCelkovyTick = 1 Then
+            tikani = tikani + 1
+        End If
         TimerTickProbehlJednou = 1
         ' This keeps hodinyZticku and minutyZticku current for ZapisTick, while the labels use the
         ' day total instead.
         PrevodTickNaCas()
         ZapisTick()
-        PisuDatumTickuDoVedlejsiDatabaze()
         ZapisPredCasemCelyDen()
         NactemeCelkovyTickZcelehoDne()
         PrevodTickNaCasCelkovy()
@@ -403,14 +408,13 @@ Public Class Form1
         Dim minuty As Single = 0
 
         ' Ticks are read as minutes, so tick / 60 gives hours with a fraction, and its text is
-        ' split at the comma. This relies on the current culture writing a comma as the decimal
-        ' separator; with any other separator no comma is found and the Else branch runs. Example:
-        ' 135 ticks give "2,25", so hours are 2 and minutes 135 - 120 = 15.
+        ' split at the current culture's decimal separator. Example: 135 ticks give "2,25", so
+        ' hours are 2 and minutes 135 - 120 = 15.
         tacky = tick / 60
 
         plocha1 = 0
         For g As Integer = 1 To Len(tacky)
-            If Mid(tacky, g, 1) = "," Then
+            If Mid(tacky, g, 1) = Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator Then
                 plocha1 = 1
                 poziceC = g
             Else
@@ -453,7 +457,7 @@ Public Class Form1
 
         plocha1 = 0
         For g As Integer = 1 To Len(tacky)
-            If Mid(tacky, g, 1) = "," Then
+            If Mid(tacky, g, 1) = Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator Then
                 plocha1 = 1
                 poziceC = g
             Else

@@ -166,9 +166,6 @@ Partial Public Class nastaveni
 
         ComboBoxHodina.Text = Form1.PoleNastaveni(7)            ' 7
         ComboBoxMinuta.Text = Form1.PoleNastaveni(8)            ' 8
-        ' Uses the Monday combos' current text. They are filled from slot 17 only further down, so
-        ' moving this line below them changes what the button shows.
-        ButtonVsechnyDnyStejne.Text = "Nastavit všem dnům stejný čas (" & ComboBoxPoHod.Text & ":" & ComboBoxPoMin.Text & ")"
 
         TextBoxSlozkaCesta.Text = Form1.PoleNastaveni(9)            ' 9
 
@@ -236,6 +233,8 @@ Partial Public Class nastaveni
 
         ComboBoxNeHod.Text = Mid(Form1.PoleNastaveni(17), 37, 2)
         ComboBoxNeMin.Text = Mid(Form1.PoleNastaveni(17), 40, 2)
+        ' Uses the Monday combos' text, so it comes after they are filled from slot 17.
+        ButtonVsechnyDnyStejne.Text = "Nastavit všem dnům stejný čas (" & ComboBoxPoHod.Text & ":" & ComboBoxPoMin.Text & ")"
 
         ' The label text is updated only for the two known tokens; any other value leaves both the
         ' checkbox and the label as they were.

@@ -455,7 +455,7 @@ Partial Public Class nastaveni
         Else
             CheckBoxJednorazove.Checked = False
         End If
-
+        LabelUlozitOtaznik.Visible = True
     End Sub
 
 #End Region
