@@ -400,29 +400,29 @@ Public Class Form1
     Public Sub PrevodTickNaCas()
 
         Dim tick As String = tikani
-        Dim tacky As String = ""
+        Dim hodinyText As String = ""
 
-        Dim plocha1 As Single = 0
+        Dim nalezenOddelovac As Single = 0
         Dim hodiny As Single = 0
-        Dim poziceC As Single = 0
+        Dim poziceOddelovace As Single = 0
         Dim minuty As Single = 0
 
         ' Ticks are read as minutes, so tick / 60 gives hours with a fraction, and its text is
         ' split at the current culture's decimal separator. Example: 135 ticks give "2,25", so
         ' hours are 2 and minutes 135 - 120 = 15.
-        tacky = tick / 60
+        hodinyText = tick / 60
 
-        plocha1 = 0
-        For g As Integer = 1 To Len(tacky)
-            If Mid(tacky, g, 1) = Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator Then
-                plocha1 = 1
-                poziceC = g
+        nalezenOddelovac = 0
+        For g As Integer = 1 To Len(hodinyText)
+            If Mid(hodinyText, g, 1) = Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator Then
+                nalezenOddelovac = 1
+                poziceOddelovace = g
             Else
             End If
         Next g
 
-        If plocha1 = 1 Then
-            hodiny = Mid(tacky, 1, poziceC - 1)
+        If nalezenOddelovac = 1 Then
+            hodiny = Mid(hodinyText, 1, poziceOddelovace - 1)
             minuty = hodiny * 60
             minutyZticku = tick - minuty
             ' Minutes below 10 get a leading zero, so 5 becomes "05" and provozHod reads as
@@ -434,7 +434,7 @@ Public Class Form1
         Else
             ' Whole hours leave no fraction. For example, 120 ticks give "2", and minutes are
             ' fixed to "00".
-            hodinyZticku = tacky
+            hodinyZticku = hodinyText
             minutyZticku = "00"
         End If
 
@@ -444,28 +444,28 @@ Public Class Form1
     Public Sub PrevodTickNaCasCelkovy()
 
         Dim tick As String = tickZCelehoDne
-        Dim tacky As String = ""
+        Dim hodinyText As String = ""
 
-        Dim plocha1 As Single = 0
+        Dim nalezenOddelovac As Single = 0
         Dim hodiny As Single = 0
-        Dim poziceC As Single = 0
+        Dim poziceOddelovace As Single = 0
         Dim minuty As Single = 0
 
         ' Same conversion as PrevodTickNaCas, applied to the stored day total: 135 ticks give 2
         ' hours and "15" minutes.
-        tacky = tick / 60
+        hodinyText = tick / 60
 
-        plocha1 = 0
-        For g As Integer = 1 To Len(tacky)
-            If Mid(tacky, g, 1) = Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator Then
-                plocha1 = 1
-                poziceC = g
+        nalezenOddelovac = 0
+        For g As Integer = 1 To Len(hodinyText)
+            If Mid(hodinyText, g, 1) = Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator Then
+                nalezenOddelovac = 1
+                poziceOddelovace = g
             Else
             End If
         Next g
 
-        If plocha1 = 1 Then
-            hodiny = Mid(tacky, 1, poziceC - 1)
+        If nalezenOddelovac = 1 Then
+            hodiny = Mid(hodinyText, 1, poziceOddelovace - 1)
             minuty = hodiny * 60
             minutyZtickuCelkovy = tick - minuty
             If minutyZtickuCelkovy < 10 Then
@@ -473,7 +473,7 @@ Public Class Form1
             End If
             hodinyZtickuCelkovy = hodiny
         Else
-            hodinyZtickuCelkovy = tacky
+            hodinyZtickuCelkovy = hodinyText
             minutyZtickuCelkovy = "00"
         End If
 

@@ -308,7 +308,7 @@ Partial Public Class nastaveni
 
 #End Region
 
-#Region "Vynuceni jedne db a top/last date"
+#Region "Sitovy soubor nastaveni"
 
 
     ''' <summary>
@@ -445,7 +445,7 @@ Partial Public Class nastaveni
     End Sub
 #End Region
 
-#Region "Cenova tabulka - pouziti pouze jednou hodnoty"
+#Region "Jednorazove vypnuti"
     ''' <summary>
     ''' Clicking the label toggles the check box as if the box itself had been clicked.
     ''' </summary>

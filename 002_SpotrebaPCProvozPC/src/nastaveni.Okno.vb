@@ -49,7 +49,7 @@ Partial Public Class nastaveni
     Private Sub RadioButtonNotebook_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButtonNotebook.CheckedChanged
         TextBoxVlastniSpotrebaCislo.Text = 40
     End Sub
-    Private Sub Button1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonUlozit.Click
+    Private Sub ButtonUlozit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonUlozit.Click
         ' All three fields must pass IsNumeric first, because the comparisons below convert the
         ' text to numbers and fail on non-numeric input.
         If IsNumeric(TextBoxVlastniSpotrebaCislo.Text) = True And IsNumeric(TextBoxKoruny.Text) = True And IsNumeric(TextBoxEuro.Text) = True Then
