@@ -23,12 +23,12 @@ Public Class VyuzitiCPU
     Private Sub TimerMysSouradnice_Tick(sender As System.Object, e As System.EventArgs) Handles TimerMysSouradnice.Tick
         ' Moving the pointer more than 50 pixels on either axis from the position saved in Form1
         ' stops both timers and closes this window.
-        If MousePosition.X.ToString < Form1.pohybMysiPrvniVstupX - 50 Or MousePosition.X.ToString > Form1.pohybMysiPrvniVstupX + 50 Then
+        If MousePosition.X < Form1.pohybMysiPrvniVstupX - 50 Or MousePosition.X > Form1.pohybMysiPrvniVstupX + 50 Then
             TimerMysSouradnice.Enabled = False
             Form1.TimerMerimVyuzitiCPU.Enabled = False
             Me.Close()
             MsgBox("Pro velký pohyb myši bylo odpočítávání odloženo o hodinu", MsgBoxStyle.Information, "Aktivita uživatele")
-        ElseIf MousePosition.Y.ToString < Form1.pohybMysiPrvniVstupY - 50 Or MousePosition.Y.ToString > Form1.pohybMysiPrvniVstupY + 50 Then
+        ElseIf MousePosition.Y < Form1.pohybMysiPrvniVstupY - 50 Or MousePosition.Y > Form1.pohybMysiPrvniVstupY + 50 Then
             TimerMysSouradnice.Enabled = False
             Form1.TimerMerimVyuzitiCPU.Enabled = False
             Me.Close()

@@ -311,7 +311,7 @@ Public Class Form1
         Dim casPrvni As String = CasAktualni
         Dim uzivatel As String = ""
 
-        uzivatel = Environment.UserName.ToString
+        uzivatel = Environment.UserName
 
         Try
             DataSetMuj.Clear()
@@ -559,31 +559,24 @@ Public Class Form1
         provozHodinCelkovyOK = hodinyZtickuCelkovy & ":" & minutyZtickuCelkovy
 
         Dim spotrebaKwHCelkovy As Double = 0
-        Dim spotrebaKwCelkovy As Double = 0
         Dim vahaJednotka As Double = 0
         Dim castka As Double = 0
-        Dim modul As String = ""
 
-        modul = ""
-        ' Only "Kc" and "Euro" set a rate. Any other value leaves the rate at 0 and the unit
-        ' empty, so the stored amount is 0.
+        ' Only "Kc" and "Euro" set a rate. Any other value leaves the rate at 0, so the stored
+        ' amount is 0.
         Select Case PoleNastaveni(3)
             Case "Kc"
                 vahaJednotka = PoleNastaveni(4)
-                modul = "Kč"
             Case "Euro"
                 vahaJednotka = PoleNastaveni(5)
-                modul = "€"
         End Select
 
         spotrebaKwHCelkovy = 0
         ' Energy is ticks × (PoleNastaveni(2) / 60) / 1000. With 90 ticks and 120 in
-        ' PoleNastaveni(2) this is 90 × 2 / 1000 = 0.18, rounded to four places. spotrebaKwCelkovy
-        ' is that value × 1000 = 180.
+        ' PoleNastaveni(2) this is 90 × 2 / 1000 = 0.18, rounded to four places.
         spotrebaKwHCelkovy = tickZCelehoDne * (PoleNastaveni(2) / 60)
         spotrebaKwHCelkovy = spotrebaKwHCelkovy / 1000
         spotrebaKwHCelkovy = Format(spotrebaKwHCelkovy, "0.0000")
-        spotrebaKwCelkovy = spotrebaKwHCelkovy * 1000
 
         ' Multiplies by the rate chosen above, e.g. 0.18 × 5 = 0.9, rounded to three places
         ' through Format and back to Double.
@@ -611,9 +604,9 @@ Public Class Form1
         DataSetMuj.Clear()
         ' The user column '---celkem---' marks the day total row apart from session rows.
         Dim prikaz As New OleDb.OleDbCommand("INSERT INTO casy (datum, casStart, casStop, tick, uzivatel, provozHod, spotreba, castka) VALUES (@datum, @casStart, @casStop,0,'---celkem---','0:00',0,0) ", sqlspojeni)
-        prikaz.Parameters.AddWithValue("@datum", CasTedMujDatum() & " " & "23:59:59c")
-        prikaz.Parameters.AddWithValue("@casStart", CasTedMujDatum() & "")
-        prikaz.Parameters.AddWithValue("@casStop", CasTedMujDatum() & "")
+        prikaz.Parameters.AddWithValue("@datum", CasTedMujDatum() & " 23:59:59c")
+        prikaz.Parameters.AddWithValue("@casStart", CasTedMujDatum())
+        prikaz.Parameters.AddWithValue("@casStop", CasTedMujDatum())
         If sqlspojeni.State = ConnectionState.Closed Then
             sqlspojeni.Open()
         End If
@@ -712,7 +705,6 @@ Public Class Form1
 
     Public Sub NactiNastaveni()
         Try
-            Dim vstup1 As String = Nothing
             ' Reads exactly 21 lines into PoleNastaveni(1..21). A shorter file makes LineInput
             ' throw, the message is shown, and only the lines read so far are set.
             FileOpen(2, cestaSetPCnvi, OpenMode.Input)
@@ -805,19 +797,11 @@ Public Class Form1
     End Sub
 
     Private Sub TimerPoprve_Tick(sender As Object, e As EventArgs) Handles TimerPoprve.Tick
-        ' jedenkrat is a local reset to 0 on every call, so the If always runs. Disabling the
-        ' timer first is what makes this one-shot, because the modal MsgBox keeps processing
-        ' messages and the timer could fire again.
-        Dim jedenkrat As Single = 0
-
-        If jedenkrat = 0 Then
-            jedenkrat = 1
-            TimerPoprve.Enabled = False
-            nastaveni.Show()
-            MsgBox("Zvolte typ vašeho počítače", MsgBoxStyle.Information, "První spuštění")
-            jedenkrat = 1
-            TimerPoprve.Enabled = False
-        End If
+        ' Disabling the timer first is what makes this one-shot, because the modal MsgBox keeps
+        ' processing messages and the timer could fire again.
+        TimerPoprve.Enabled = False
+        nastaveni.Show()
+        MsgBox("Zvolte typ vašeho počítače", MsgBoxStyle.Information, "První spuštění")
 
     End Sub
 

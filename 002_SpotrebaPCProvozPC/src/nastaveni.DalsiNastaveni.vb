@@ -197,9 +197,6 @@ Partial Public Class nastaveni
         CheckBoxSo.Checked = True
         CheckBoxNe.Checked = True
 
-        ComboBoxPoHod.Text = ComboBoxPoHod.Text
-        ComboBoxPoMin.Text = ComboBoxPoMin.Text
-
         ComboBoxUtHod.Text = ComboBoxPoHod.Text
         ComboBoxUtMin.Text = ComboBoxPoMin.Text
 
@@ -318,7 +315,6 @@ Partial Public Class nastaveni
     Public Sub NactiNastaveniSitoveSoubor()
 
         Try
-            Dim Obsah As String = Nothing
             ' File number 2 is used by both the read and the write, so the read has to be closed
             ' before the write opens.
             FileOpen(2, Form1.PoleNastaveni(9), OpenMode.Input)

@@ -35,7 +35,7 @@ Partial Public Class nastaveni
         Form1.NactiNastaveni()
         ZadejPredvolbyZnastaveni()
         ' The default backup file name is the computer name plus ".mdb", e.g. "PC01.mdb".
-        OpenFileDialog2.FileName = System.Environment.MachineName.ToString & ".mdb"
+        OpenFileDialog2.FileName = System.Environment.MachineName & ".mdb"
     End Sub
     ''' <summary>
     ''' Picking a preset overwrites any custom power draw the user typed.
